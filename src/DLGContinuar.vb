@@ -1,9 +1,14 @@
 Public Class DLGContinuar
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Dim n As New FrmAlquiler
+        ' The running main form; index is the row Cargar_Liberar has just released, which gets the
+        ' same rental back with its end moved on.
+        Dim n As FrmAlquiler = My.Forms.FrmAlquiler
         Me.DialogResult = Windows.Forms.DialogResult.OK
+        n.DTGPCs.Item(1, CInt(index)).Value = Codigo
+        n.DTGPCs.Item(2, CInt(index)).Value = H_i
         n.DTGPCs.Item(3, CInt(index)).Value = SumarHoras(H_f, CmbH.Text & ":" & CmbM.Text)
+        n.DTGPCs.Item(4, CInt(index)).Value = "OCUPADO"
         Me.Close()
     End Sub
 

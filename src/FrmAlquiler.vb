@@ -235,11 +235,12 @@ Public Class FrmAlquiler
     End Sub
 
     ''' <summary>
-    ''' PC, Codigo, H_i and H_f are taken before the row is reset, so they still hold the rental's
-    ''' values when FrmLiberarPC opens. FrmLiberarPC is shown modeless, so the caller keeps running.
+    ''' PC, Codigo, H_i and H_f, and the row in index, are taken before the row is reset, so they
+    ''' still hold the rental's values when FrmLiberarPC opens. FrmLiberarPC is shown modeless, so the caller keeps running.
     ''' </summary>
     Private Sub Cargar_Liberar(ByVal index As Integer)
         Dim FrmLiberarPC As New FrmLiberarPC
+        Modulo.index = index
         PC = Me.DTGPCs.Item(0, index).Value
         Codigo = Me.DTGPCs.Item(1, index).Value
         H_i = Me.DTGPCs.Item(2, index).Value
@@ -340,13 +341,13 @@ Public Class FrmAlquiler
     End Sub
 
     Private Sub BtnUsuarios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUsuarios.Click
-        Dim FrmUsuarios As New FrmUsuarios
+        Dim FrmUsuarios As New FrmAdminUsers
         FrmUsuarios.ShowDialog()
 
     End Sub
 
     Private Sub BtnAlqAnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAlqAnt.Click
-        Dim FrmLoginAnt As New FrmLoginAnt
+        Dim FrmLoginAnt As New FrmAnteriores
         FrmLoginAnt.ShowDialog()
 
     End Sub

@@ -96,20 +96,6 @@ Public Class FrmAnteriores
     Private Sub CmbM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbM.SelectedIndexChanged
         TxtImporte.Text = Calcular_Importe(CDbl(CmbH.Text), CDbl(CmbM.Text))
     End Sub
-    ''' <summary>
-    ''' Hours are charged as whole units and minutes by bracket, e.g. 1 hour and 20 minutes gives 1
-    ''' + 0.5 = 1.5. Minutes outside the listed brackets add nothing.
-    ''' </summary>
-    Public Function Calcular_Importe(ByVal hrs As Decimal, ByVal min As Decimal) As Decimal
-        Dim pago As Decimal
-        Select Case min
-            Case 0 : pago = 0
-            Case 1 To 15 : pago = 0.3
-            Case 16 To 30 : pago = 0.5
-            Case 31 To 45 : pago = 0.8
-        End Select
-        Calcular_Importe = pago + hrs
-    End Function
     Private Sub CmbH_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbH.SelectedIndexChanged
         ' An empty minute box becomes 0, so CDbl gets a number.
         If CmbM.Text = "" Then CmbM.Text = 0
