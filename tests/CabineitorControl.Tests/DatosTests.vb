@@ -21,4 +21,122 @@ Public Class DatosTests
         Assert.Equal("BET", f.TxtUser.Text)
         Assert.Equal("paga al contado", f.TxtObs.Text)
     End Sub
+
+    <Fact>
+    Public Sub UsuarioNuevoSeGuardaConCodigoEdadYFecha()
+        Dim f As New FrmAdminUsers
+        Assert.Single(Con(Sub() f.Show(), Ok))
+        f.BtnNuevo.PerformClick()
+        f.TxtNomb.Text = "juan carlos"
+        Enter(f, "TxtNomb_KeyPress")
+        f.TxtApell.Text = "perez"
+        Enter(f, "TxtApell_KeyPress")
+        f.TxtMail.Text = "jcp"
+        Enter(f, "TxtMail_KeyPress")
+        f.MTxtNac.Text = "15/03/1990"
+        f.TxtObs.Text = "cliente nuevo"
+        Assert.Equal({"Registro Agregado Satisfactoriamente"}, Con(Sub() f.BtnGuardar.PerformClick(), Ok))
+        Dim g As FrmAdminUsers = Abrir(Of FrmAdminUsers)()
+        Assert.Equal("JUPJ", g.TxtCod.Text)
+        Assert.Equal("Juan Carlos", g.TxtNomb.Text)
+        Assert.Equal("Perez", g.TxtApell.Text)
+        Assert.Equal("jcp@hotmail.com", g.TxtMail.Text)
+        Assert.Equal("15/03/1990", g.MTxtNac.Text)
+        Assert.Equal(CStr(Date.Today.Year - 1990), g.TxtEdad.Text)
+        Assert.Equal("cliente nuevo", g.TxtObs.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UsuarioSinNombreNoSeGuarda()
+        Usuario("Ana", "x")
+        Dim f As FrmAdminUsers = Abrir(Of FrmAdminUsers)()
+        f.BtnNuevo.PerformClick()
+        Assert.Equal({"Faltan Datos del Usuario"}, Con(Sub() f.BtnGuardar.PerformClick(), Ok))
+        Cargar_Tabla("Select * from Usuarios")
+        Assert.Equal(1, dt.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UsuariosSeRecorrenBuscanModificanYEliminan()
+        Usuario("Ana", "a")
+        Usuario("Beto", "b")
+        Usuario("Carla", "c")
+        Dim f As FrmAdminUsers = Abrir(Of FrmAdminUsers)()
+        Assert.Equal("Registro 1 de 3", f.GBCount.Text)
+        f.BtnUltimo.PerformClick()
+        Assert.Equal("CAR", f.TxtCod.Text)
+        f.BtnSig.PerformClick()
+        Assert.Equal("Registro 3 de 3", f.GBCount.Text)
+        f.BtnAnterior.PerformClick()
+        Assert.Equal("BET", f.TxtCod.Text)
+        f.BtnPrimero.PerformClick()
+        Assert.Equal("ANA", f.TxtCod.Text)
+        f.txtbuscar.Text = "CAR"
+        Evento(f, "BtnBuscar_Click", EventArgs.Empty)
+        Assert.Equal("Carla", f.TxtNomb.Text)
+        f.BtnSig.PerformClick()
+        f.BtnModificar.PerformClick()
+        f.TxtNomb.Text = "Roberto"
+        f.MTxtNac.Text = "01/02/2000"
+        Assert.Equal({"Desea Actualizar el Registro: BET", "Actualizacion Satisfactoria"}, Con(Sub() f.BtnUpdate.PerformClick(), Si, Ok))
+        Cargar_Tabla("Select Nombre, Fech_Nac, Edad from Usuarios where Cod_User = 'BET'")
+        Assert.Equal("Roberto", dt.Rows(0)(0))
+        Assert.Equal(#2/1/2000#, dt.Rows(0)(1))
+        Assert.Equal(CLng(Date.Today.Year - 2000), dt.Rows(0)(2))
+        Con(Sub() f.BtnEliminar.PerformClick(), Si)
+        Assert.Equal("Registro 1 de 2", f.GBCount.Text)
+        Assert.Equal("ANA", f.TxtCod.Text)
+        Cargar_Tabla("Select Cod_User from Usuarios order by Cod_User")
+        Assert.Equal({"ANA", "CAR"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
+    <Fact>
+    Public Sub AlquilerAnteriorSeAgregaMuestraYQuita()
+        Usuario("Ana", "a")
+        Dim f As FrmAnteriores = Abrir(Of FrmAnteriores)()
+        f.TxtFiltro.Text = "An"
+        Enter(f, "TxtFiltro_KeyPress")
+        f.CmbPc.SelectedItem = "PC03"
+        f.Cmbhora.SelectedItem = "10"
+        f.CmbMin.SelectedItem = "20"
+        f.CmbH.SelectedItem = "01"
+        f.CmbM.SelectedItem = "30"
+        Assert.Equal({"Registro Guardado Satisfactoriamente"}, Con(Sub() f.BtnAgregar.PerformClick(), Ok))
+        Assert.Equal("Cantidad de Registros: 1", f.LblRegistros.Text)
+        Dim fila As DataGridViewRow = f.DTGAlq.Rows(0)
+        Assert.Equal({"ANA", "PC03", "10:20", "11:50"}, Enumerable.Range(0, 4).Select(Function(i) CStr(fila.Cells(i).Value)))
+        Assert.Equal(Date.Today, fila.Cells(4).Value)
+        Assert.Equal(1.5, fila.Cells(5).Value)
+        Evento(f, "DTGAlq_CellClick", New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal("Ana, Perez (36)", f.LblNombre.Text)
+        Con(Sub() f.BtnQuitar.PerformClick(), Si)
+        Assert.Equal(0, f.DTGAlq.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AlquilerAnteriorSinPCNoSeAgrega()
+        Usuario("Ana", "a")
+        Dim f As FrmAnteriores = Abrir(Of FrmAnteriores)()
+        f.TxtFiltro.Text = "An"
+        Enter(f, "TxtFiltro_KeyPress")
+        f.Cmbhora.SelectedItem = "10"
+        f.CmbMin.SelectedItem = "20"
+        f.CmbH.SelectedItem = "01"
+        Assert.Equal({"Faltan Datos"}, Con(Sub() f.BtnAgregar.PerformClick(), Ok))
+        Assert.Equal(0, f.DTGAlq.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub VentanaPrincipalAbreUsuariosAnterioresYAcercaDe()
+        Usuario("Ana", "a")
+        Dim f As FrmAlquiler = Principal()
+        Dim descripcion As String = ""
+        Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnUsuarios.PerformClick(), Ok))
+        Assert.Equal({"Alquileres no Registrados"}, Con(Sub() f.BtnAlqAnt.PerformClick(), Ok))
+        Assert.Equal({"Acerca de ..."}, Con(Sub() f.BtnCerrar.PerformClick(), Sub(a)
+                                                                                 descripcion = CType(a, About).TextBoxDescription.Text
+                                                                                 a.DialogResult = DialogResult.Cancel
+                                                                             End Sub))
+        Assert.Equal(GetType(FrmAlquiler).Assembly.GetCustomAttributes(GetType(Reflection.AssemblyDescriptionAttribute), False).Cast(Of Reflection.AssemblyDescriptionAttribute).Single().Description, descripcion)
+    End Sub
 End Class
