@@ -1,0 +1,114 @@
+Imports System.Drawing.Printing
+
+Public Class ConsultasTests
+    Inherits Prueba
+
+    ' Another day of this year: the range reports take the year from today.
+    Private ReadOnly Otro As Date = If(Date.Today.DayOfYear > 10, Date.Today.AddDays(-10), Date.Today.AddDays(10))
+
+    ''' <summary>
+    ''' Rentals on two dates, a service on each, and an expense today, as the forms write them.
+    ''' </summary>
+    Public Sub New()
+        Cargar_Tabla("INSERT INTO Usuarios VALUES('ANA', 'Ana', 'Perez', '15/03/1990', 36, 'mail', 'a')")
+        Cargar_Tabla("INSERT INTO Usuarios VALUES('BET', 'Beto', 'Diaz', '15/03/1990', 36, 'mail', 'b')")
+        Cargar_Tabla("INSERT INTO Alquiler VALUES('ANA', 'PC01', '10:00', '11:00', '" & Date.Today & "', 1)")
+        Cargar_Tabla("INSERT INTO Alquiler VALUES(?, ?, ?, ?, ?, ?)", "BET", "PC02", "10:30", "11:45", Date.Today, 1.3)
+        Cargar_Tabla("INSERT INTO Alquiler VALUES(?, ?, ?, ?, ?, ?)", "ANA", "PC02", "09:00", "09:30", Otro, 0.5)
+        Cargar_Tabla("INSERT INTO OtrosIngDiarios VALUES(?, ?, ?, ?, ?)", 2, "ANA", Date.Today, 10, 1.5)
+        Cargar_Tabla("INSERT INTO OtrosIngDiarios VALUES(?, ?, ?, ?, ?)", 4, "BET", Otro, 1, 2)
+        Cargar_Tabla("INSERT INTO Egresos (Fecha, Concepto, Cantidad) VALUES(?, ?, ?)", Date.Today, "Luz", 0.5)
+    End Sub
+
+    Private Shared Function Informe(ByVal c As FrmConsul) As String
+        Return c.RText.Text.Replace(vbCr, "")
+    End Function
+
+    Private Shared Sub Total(ByVal c As FrmConsul, ByVal registros As Integer, ByVal suma As String, ByVal ParamArray filas() As String)
+        For Each fila As String In filas
+            Assert.Matches("\n" & fila.Replace(" ", " +") & " *\n", Informe(c))
+        Next
+        Assert.Contains("REGISTROS: " & registros & vbLf & "TOTAL S/.  " & suma, Informe(c))
+    End Sub
+
+    <Fact>
+    Public Sub ReportesGenerales()
+        Dim c As FrmConsul = Abrir(Of FrmConsul)()
+        Total(c, 3, "2.8", "ANA PC01 10:00 11:00 " & Date.Today & " 1")
+        c.RBPorUser.Checked = True
+        Total(c, 2, "2.8", "ANA Ana 1.5", "BET Beto 1.3")
+        c.RBPMaq.Checked = True
+        Total(c, 2, "2.8", "PC01 1", "PC02 1.8")
+        c.RBFechas.Checked = True
+        Total(c, 2, "2.8", Date.Today & " 2.3", Otro & " 0.5")
+    End Sub
+
+    <Fact>
+    Public Sub ReportesEnFecha()
+        Dim c As FrmConsul = Abrir(Of FrmConsul)()
+        c.DTPHoy.Value = Otro
+        Total(c, 1, "0.5", Otro & " ANA PC02 09:00 09:30 0.5")
+        c.DTPHoy.Value = Date.Today
+        Total(c, 2, "2.3", Date.Today & " BET PC02 10:30 11:45 1.3")
+        c.RBUserFech.Checked = True
+        Total(c, 2, "2.3", "Beto BET PC02 " & Date.Today.ToString("yyyy-MM-dd") & " 1.3")
+        c.RBMaqFech.Checked = True
+        Total(c, 2, "2.3", "PC01 1", "PC02 1.3")
+    End Sub
+
+    <Fact>
+    Public Sub ConsultaSQL()
+        Dim c As FrmConsul = Abrir(Of FrmConsul)()
+        Dim columna As Action(Of Form) = Sub(f)
+                                             f.Controls.OfType(Of TextBox).Single().Text = "5"
+                                             f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                         End Sub
+        Con(Sub() c.BtnSQL.PerformClick(), columna)
+        Total(c, 3, "2.8")
+        c.TxtSQL.Text = "Select * From Alquiler Where Fecha = #" & Otro.Month & "/" & Otro.Day & "/" & Otro.Year & "#"
+        Con(Sub() c.BtnSQL.PerformClick(), columna)
+        Total(c, 1, "0.5", "ANA PC02 09:00 09:30 " & Otro & " 0.5")
+    End Sub
+
+    <Fact>
+    Public Sub ReportesConRango()
+        Dim c As FrmConsul = Abrir(Of FrmConsul)()
+        c.BtnService.PerformClick()
+        Total(c, 1, "1.5", "2 Copias " & Date.Today.ToString("yyyy-MM-dd") & " Ana 10 1.5")
+        c.BtnEgresos.PerformClick()
+        Total(c, 1, "0.5")
+        c.BtnAmbos.PerformClick()
+        Total(c, 2, "2.3")
+        Total(c, 1, "1.5")
+        Assert.Contains("Resumen de Ingresos: S/.2.3 + S/.1.5 = S/.3.8", Informe(c))
+        c.DTPDesde.Value = Otro
+        c.DTPHasta.Value = Otro
+        c.BtnGeneral.PerformClick()
+        Assert.Contains("TOTAL DE ALQUILERES : S/.0.5" & vbLf & "TOTAL DE SERVICIOS  : S/.2" & vbLf & "TOTAL DE EGRESOS    : S/.0", Informe(c))
+        c.DTPDesde.Value = Date.Today
+        c.DTPHasta.Value = Date.Today
+        c.BtnGeneral.PerformClick()
+        Assert.Contains("TOTAL LIQUIDO       : S/.3.3", Informe(c))
+    End Sub
+
+    <Fact>
+    Public Sub InformeSeGuardaYSeVePrevio()
+        Dim c As FrmConsul = Abrir(Of FrmConsul)()
+        Dim archivo As String = IO.Path.Combine(IO.Path.GetTempPath(), "informe-" & Guid.NewGuid().ToString() & ".txt")
+        Con(Sub() c.BtnGuardar.PerformClick(), Sub(d)
+                                                    d.Controls.OfType(Of ComboBox).First(Function(x) x.Text = "").Text = archivo
+                                                    d.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                                End Sub)
+        Assert.Equal(Informe(c), IO.File.ReadAllText(archivo).Replace(vbCr, ""))
+        IO.File.Delete(archivo)
+        Dim paginas As Integer = 0
+        AddHandler c.PrintDocument1.PrintPage, Sub(s, e) paginas += 1
+        Dim vista As Form = Nothing
+        Assert.Single(Con(Sub() c.BtnPrint.PerformClick(), Sub(d)
+                                                                vista = d
+                                                                d.DialogResult = DialogResult.Cancel
+                                                            End Sub))
+        Assert.IsType(Of PrintPreviewDialog)(vista)
+        Assert.True(paginas > 0)
+    End Sub
+End Class
