@@ -106,6 +106,12 @@ Public Class ConsultasTests
         Dim vista As Form = Nothing
         Assert.Single(Con(Sub() c.BtnPrint.PerformClick(), Sub(d)
                                                                 vista = d
+                                                                ' The preview draws its pages once it is on screen.
+                                                                For intento As Integer = 1 To 250
+                                                                    If paginas > 0 Then Exit For
+                                                                    Application.DoEvents()
+                                                                    Threading.Thread.Sleep(20)
+                                                                Next
                                                                 d.DialogResult = DialogResult.Cancel
                                                             End Sub))
         Assert.IsType(Of PrintPreviewDialog)(vista)

@@ -90,17 +90,25 @@ Public Class DatosTests
         Assert.Equal({"ANA", "CAR"}, dt.Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
     End Sub
 
-    <Fact>
-    Public Sub AlquilerAnteriorSeAgregaMuestraYQuita()
+    ''' <summary>
+    ''' Alquileres Anteriores with a rental for Ana from 10:20 for 01:30, on pc where it is given.
+    ''' </summary>
+    Private Shared Function Anterior(ByVal pc As String) As FrmAnteriores
         Usuario("Ana", "a")
         Dim f As FrmAnteriores = Abrir(Of FrmAnteriores)()
         f.TxtFiltro.Text = "An"
         Enter(f, "TxtFiltro_KeyPress")
-        f.CmbPc.SelectedItem = "PC03"
+        If pc IsNot Nothing Then f.CmbPc.SelectedItem = pc
         f.Cmbhora.SelectedItem = "10"
         f.CmbMin.SelectedItem = "20"
         f.CmbH.SelectedItem = "01"
         f.CmbM.SelectedItem = "30"
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub AlquilerAnteriorSeAgregaMuestraYQuita()
+        Dim f As FrmAnteriores = Anterior("PC03")
         Assert.Equal({"Registro Guardado Satisfactoriamente"}, Con(Sub() f.BtnAgregar.PerformClick(), Ok))
         Assert.Equal("Cantidad de Registros: 1", f.LblRegistros.Text)
         Dim fila As DataGridViewRow = f.DTGAlq.Rows(0)
@@ -115,13 +123,7 @@ Public Class DatosTests
 
     <Fact>
     Public Sub AlquilerAnteriorSinPCNoSeAgrega()
-        Usuario("Ana", "a")
-        Dim f As FrmAnteriores = Abrir(Of FrmAnteriores)()
-        f.TxtFiltro.Text = "An"
-        Enter(f, "TxtFiltro_KeyPress")
-        f.Cmbhora.SelectedItem = "10"
-        f.CmbMin.SelectedItem = "20"
-        f.CmbH.SelectedItem = "01"
+        Dim f As FrmAnteriores = Anterior(Nothing)
         Assert.Equal({"Faltan Datos"}, Con(Sub() f.BtnAgregar.PerformClick(), Ok))
         Assert.Equal(0, f.DTGAlq.Rows.Count)
     End Sub
