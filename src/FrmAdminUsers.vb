@@ -5,8 +5,8 @@ Public Class FrmAdminUsers
     Dim intfila As Integer
 
     Private Sub BtnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSalir.Click
-        ' Hide keeps this form instance and its position for the next time it is shown.
-        Me.Hide()
+        ' Close ends ShowDialog, so the caller gets its window back.
+        Me.Close()
     End Sub
 
     Private Sub FrmNuevoUsuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

@@ -133,7 +133,9 @@ Public Class DatosTests
         Usuario("Ana", "a")
         Dim f As FrmAlquiler = Principal()
         Dim descripcion As String = ""
-        Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnUsuarios.PerformClick(), Ok))
+        Dim cerrar As Action(Of Form) = Sub(u) CType(u, FrmAdminUsers).BtnSalir.PerformClick()
+        Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnUsuarios.PerformClick(), cerrar))
+        Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnNuevo.PerformClick(), cerrar))
         Assert.Equal({"Alquileres no Registrados"}, Con(Sub() f.BtnAlqAnt.PerformClick(), Ok))
         Assert.Equal({"Acerca de ..."}, Con(Sub() f.BtnCerrar.PerformClick(), Sub(a)
                                                                                  descripcion = CType(a, About).TextBoxDescription.Text
