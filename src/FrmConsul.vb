@@ -213,8 +213,13 @@ Public Class FrmConsul
 
     ' IMPRIMIR E IMPRIMIR PREVIO
     Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
+        ' Mono's preview leaves its own controller on the document, and Mono's print dialog its
+        ' wrapper: each button puts back the controller it found, so that Imprimir goes to the
+        ' printer and Previo to the preview, whichever came first.
+        Dim Controlador As PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = Controlador
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -271,11 +276,13 @@ Public Class FrmConsul
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         'impr
+        Dim Controlador As PrintController = PrintDocument1.PrintController
         PrintDialog1.Document = PrintDocument1
 
         If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PrintDocument1.Print()
         End If
+        PrintDocument1.PrintController = Controlador
     End Sub
 
     Private Sub BtnEgresos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEgresos.Click

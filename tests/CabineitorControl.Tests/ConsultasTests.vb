@@ -104,17 +104,38 @@ Public Class ConsultasTests
         Dim paginas As Integer = 0
         AddHandler c.PrintDocument1.PrintPage, Sub(s, e) paginas += 1
         Dim vista As Form = Nothing
-        Assert.Single(Con(Sub() c.BtnPrint.PerformClick(), Sub(d)
-                                                                vista = d
-                                                                ' The preview draws its pages once it is on screen.
-                                                                For intento As Integer = 1 To 250
-                                                                    If paginas > 0 Then Exit For
-                                                                    Application.DoEvents()
-                                                                    Threading.Thread.Sleep(20)
-                                                                Next
-                                                                d.DialogResult = DialogResult.Cancel
-                                                            End Sub))
+        Dim previo As Action(Of Form) = Sub(d)
+                                            vista = d
+                                            ' The preview draws its pages once it is on screen.
+                                            For intento As Integer = 1 To 250
+                                                If paginas > 0 Then Exit For
+                                                Application.DoEvents()
+                                                Threading.Thread.Sleep(20)
+                                            Next
+                                            d.DialogResult = DialogResult.Cancel
+                                        End Sub
+        Assert.Single(Con(Sub() c.BtnPrint.PerformClick(), previo))
         Assert.IsType(Of PrintPreviewDialog)(vista)
         Assert.True(paginas > 0)
+        ' Imprimir after Previo sends a job to the printer (the CUPS PDF printer that CI sets up), and
+        ' a Previo after that draws its pages again and prints nothing.
+        Dim trabajo As Integer = UltimoTrabajo()
+        Assert.Single(Con(Sub() c.Button2.PerformClick(), Sub(d) d.AcceptButton.PerformClick()))
+        Assert.True(UltimoTrabajo() > trabajo)
+        trabajo = UltimoTrabajo()
+        paginas = 0
+        Assert.Single(Con(Sub() c.BtnPrint.PerformClick(), previo))
+        Assert.True(paginas > 0)
+        Assert.Equal(trabajo, UltimoTrabajo())
     End Sub
+
+    ''' <summary>
+    ''' The number of the newest job that CUPS holds, done or not, or 0.
+    ''' </summary>
+    Private Shared Function UltimoTrabajo() As Integer
+        Dim lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim trabajos As String() = lpstat.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        lpstat.WaitForExit()
+        Return trabajos.Select(Function(t) CInt(t.Split(" "c)(0).Split("-"c).Last())).DefaultIfEmpty(0).Max()
+    End Function
 End Class
