@@ -291,6 +291,7 @@ Public Class FrmAlquiler
         Dim FrmAdminUsers As New FrmAdminUsers
         FrmAdminUsers.ShowDialog()
         FrmAdminUsers.BtnNuevo.PerformClick()
+        FrmAdminUsers.Dispose()
     End Sub
 
     ''' <summary>
@@ -331,24 +332,28 @@ Public Class FrmAlquiler
     Private Sub BtnPCs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPCs.Click
         Dim FrmPCs As New FrmPCs
         FrmPCs.ShowDialog()
+        FrmPCs.Dispose()
 
     End Sub
 
     Private Sub BtnService_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnService.Click
         Dim FrmServicios As New FrmServicios
         FrmServicios.ShowDialog()
+        FrmServicios.Dispose()
 
     End Sub
 
     Private Sub BtnUsuarios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUsuarios.Click
         Dim FrmUsuarios As New FrmAdminUsers
         FrmUsuarios.ShowDialog()
+        FrmUsuarios.Dispose()
 
     End Sub
 
     Private Sub BtnAlqAnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAlqAnt.Click
         Dim FrmLoginAnt As New FrmAnteriores
         FrmLoginAnt.ShowDialog()
+        FrmLoginAnt.Dispose()
 
     End Sub
 
@@ -415,12 +420,14 @@ Public Class FrmAlquiler
     Private Sub BtnConsultas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConsultas.Click
         Dim FrmConsul As New FrmConsul
         FrmConsul.ShowDialog()
+        FrmConsul.Dispose()
 
     End Sub
 
     Private Sub BtnEgresos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEgresos.Click
         Dim FrmEgresos As New FrmEgresos
         FrmEgresos.ShowDialog()
+        FrmEgresos.Dispose()
 
     End Sub
 End Class

@@ -133,10 +133,20 @@ Public Class DatosTests
         Usuario("Ana", "a")
         Dim f As FrmAlquiler = Principal()
         Dim descripcion As String = ""
-        Dim cerrar As Action(Of Form) = Sub(u) CType(u, FrmAdminUsers).BtnSalir.PerformClick()
+        ' Each screen closes with its own Cerrar, and the main window disposes it.
+        Dim pantallas As New List(Of Form)
+        Dim cerrar As Action(Of Form) = Sub(u)
+                                            pantallas.Add(u)
+                                            CType(u.Controls.Find(If(TypeOf u Is FrmAdminUsers, "BtnSalir", "BtnCerrar"), True).Single(), Button).PerformClick()
+                                        End Sub
         Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnUsuarios.PerformClick(), cerrar))
         Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnNuevo.PerformClick(), cerrar))
-        Assert.Equal({"Alquileres no Registrados"}, Con(Sub() f.BtnAlqAnt.PerformClick(), Ok))
+        Assert.Equal({"Alquileres no Registrados"}, Con(Sub() f.BtnAlqAnt.PerformClick(), cerrar))
+        Assert.Equal({"PCs"}, Con(Sub() f.BtnPCs.PerformClick(), cerrar))
+        Assert.Equal({"Servicios"}, Con(Sub() f.BtnService.PerformClick(), cerrar))
+        Assert.Equal({"Consultas"}, Con(Sub() f.BtnConsultas.PerformClick(), cerrar))
+        Assert.Equal({"Egresos"}, Con(Sub() f.BtnEgresos.PerformClick(), cerrar))
+        Assert.All(pantallas, Sub(u) Assert.True(u.IsDisposed, u.Text))
         Assert.Equal({"Acerca de ..."}, Con(Sub() f.BtnCerrar.PerformClick(), Sub(a)
                                                                                  descripcion = CType(a, About).TextBoxDescription.Text
                                                                                  a.DialogResult = DialogResult.Cancel
