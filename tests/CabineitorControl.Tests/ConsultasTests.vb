@@ -20,10 +20,6 @@ Public Class ConsultasTests
         Cargar_Tabla("INSERT INTO Egresos (Fecha, Concepto, Cantidad) VALUES(?, ?, ?)", Date.Today, "Luz", 0.5)
     End Sub
 
-    Private Shared Function Informe(ByVal c As FrmConsul) As String
-        Return c.RText.Text.Replace(vbCr, "")
-    End Function
-
     Private Shared Sub Total(ByVal c As FrmConsul, ByVal registros As Integer, ByVal suma As String, ByVal ParamArray filas() As String)
         For Each fila As String In filas
             Assert.Matches("\n" & fila.Replace(" ", " +") & " *\n", Informe(c))

@@ -1,10 +1,6 @@
 Public Class PantallasTests
     Inherits Prueba
 
-    Private Shared Function Informe(ByVal c As FrmConsul) As String
-        Return c.RText.Text.Replace(vbCr, "")
-    End Function
-
     <Fact>
     Public Sub PCsSeAgreganYQuitan()
         Dim p As FrmPCs = Abrir(Of FrmPCs)()

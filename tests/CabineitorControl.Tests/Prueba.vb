@@ -69,6 +69,13 @@ Public MustInherit Class Prueba
     End Function
 
     ''' <summary>
+    ''' The report FrmConsul shows, with its lines ending in LF alone.
+    ''' </summary>
+    Protected Shared Function Informe(ByVal c As FrmConsul) As String
+        Return c.RText.Text.Replace(vbCr, "")
+    End Function
+
+    ''' <summary>
     ''' Runs a form's own event handler, for events a test can't raise by a click.
     ''' </summary>
     Protected Shared Sub Evento(ByVal f As Object, ByVal handler As String, ByVal e As EventArgs)
