@@ -146,8 +146,9 @@ Public Class FrmAdminUsers
 
     Private Sub TxtMail_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtMail.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
-            ' Enter appends the fixed domain, so only the user part of the address is typed.
-            TxtMail.Text += "@hotmail.com"
+            ' Enter appends the fixed domain where no address is complete, so only the user part of
+            ' the address is typed.
+            If InStr(TxtMail.Text, "@") = 0 Then TxtMail.Text += "@hotmail.com"
             MTxtNac.Focus()
         End If
     End Sub
@@ -195,6 +196,7 @@ Public Class FrmAdminUsers
             ' ECancel is True here, so this click runs the cancel branch of BtnNuevo_Click. That
             ' branch makes the fields read-only, reloads the table and shows row intfila.
             BtnNuevo.PerformClick()
+            GBCount.Text = "Registro " & intfila + 1 & " de " & dt.Rows.Count
             BtnGuardar.Enabled = False
 
         Catch ex As Exception
@@ -250,23 +252,28 @@ Public Class FrmAdminUsers
     End Sub
 
     Private Sub BtnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnUpdate.Click
-        If MsgBox("Desea Actualizar el Registro: " & TxtCod.Text, MsgBoxStyle.YesNo, "Sistema") = MsgBoxResult.Yes Then
+        Try
+            If MsgBox("Desea Actualizar el Registro: " & TxtCod.Text, MsgBoxStyle.YesNo, "Sistema") = MsgBoxResult.Yes Then
 
-            TxtEdad.Text = DateTime.Today.Year - CInt(Extrae(MTxtNac.Text, 7, 4))
-            ' Notes are not part of the SET list, so the stored observation stays as it was. The
-            ' row is matched only by Cod_User, taken from TxtCod.
-            strsql = "UPDATE Usuarios SET Nombre='" & Comillas(TxtNomb.Text) & "', Apellido='" & Comillas(TxtApell.Text) & "', Fech_Nac ='" & Comillas(MTxtNac.Text) & "', Edad =" & CInt(TxtEdad.Text) & ", Email ='" & Comillas(TxtMail.Text) & "' WHERE Cod_User='" & Comillas(TxtCod.Text) & "'"
-            Cargar_Tabla(strsql)
-            Cargar_Tabla("Select * From Usuarios")
-            ActualizarTexto(intfila)
+                TxtEdad.Text = DateTime.Today.Year - CInt(Extrae(MTxtNac.Text, 7, 4))
+                ' The row is matched only by Cod_User, taken from TxtCod.
+                strsql = "UPDATE Usuarios SET Nombre='" & Comillas(TxtNomb.Text) & "', Apellido='" & Comillas(TxtApell.Text) & "', Fech_Nac ='" & Comillas(MTxtNac.Text) & "', Edad =" & CInt(TxtEdad.Text) & ", Email ='" & Comillas(TxtMail.Text) & "', Observacion=? WHERE Cod_User='" & Comillas(TxtCod.Text) & "'"
+                Cargar_Tabla(strsql, TxtObs.Text)
+                Cargar_Tabla("Select * From Usuarios")
+                ActualizarTexto(intfila)
 
-            MsgBox("Actualizacion Satisfactoria", MsgBoxStyle.Information)
+                MsgBox("Actualizacion Satisfactoria", MsgBoxStyle.Information)
 
-            ' ECancel is still True, so this click runs the cancel branch and leaves edit mode.
-            BtnModificar.PerformClick()
-            BtnGuardar.Enabled = False
-            BtnUpdate.Enabled = False
-        End If
+                ' In edit mode ECancel is True, so this click runs the cancel branch and leaves it.
+                If ECancel Then BtnModificar.PerformClick()
+                BtnGuardar.Enabled = False
+                BtnUpdate.Enabled = False
+            End If
+
+        Catch ex As Exception
+            MsgBox("Sistema: " & ex.Message, MsgBoxStyle.Critical)
+
+        End Try
     End Sub
 
     Private Sub BtnEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEliminar.Click

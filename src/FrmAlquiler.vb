@@ -9,10 +9,11 @@ Public Class FrmAlquiler
     Dim MCancel As Boolean = False
 
     ''' <summary>
-    ''' Closing only hides the form, so both timers keep running. The tray icon's double-click shows
-    ''' it again.
+    ''' Closing by the user only hides the form, so both timers keep running. The tray icon's
+    ''' double-click shows it again. Any other close, such as a shutdown, goes ahead.
     ''' </summary>
     Private Sub FrmAlquiler_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         Me.Visible = False
         NotifyIcon.BalloonTipText = "Se a Ocultado el Programa, DobleClick aqui para Mostrarlo"
@@ -101,10 +102,10 @@ Public Class FrmAlquiler
     End Sub
 
     Private Sub LstUsers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LstUsers.SelectedIndexChanged
+        ' Clearing the list leaves no selection, and the filter's table in dt must stay as it is.
+        If Me.LstUsers.SelectedIndex = -1 Then Exit Sub
         Try
             Call Cargar_Tabla("Select Cod_User,Nombre,Observacion from Usuarios")
-            ' With no selection, SelectedIndex is -1 and the lookup throws, which the Catch
-            ' reports.
             Dim Filtro As String = CType(Me.LstUsers.Items.Item(Me.LstUsers.SelectedIndex), String)
             ' If two users share a name, the last matching row fills TxtUser and TxtObs.
             For Me.i = 0 To dt.Rows.Count - 1
@@ -245,8 +246,8 @@ Public Class FrmAlquiler
         Codigo = Me.DTGPCs.Item(1, index).Value
         H_i = Me.DTGPCs.Item(2, index).Value
         H_f = Me.DTGPCs.Item(3, index).Value
-        ' Column 0 is rebuilt from the row position. For example, index 2 gives "PC03".
-        Me.DTGPCs.Item(0, index).Value = "PC0" & (index + 1)
+        ' Column 0 keeps the machine's own id.
+        Me.DTGPCs.Item(0, index).Value = PC
         Me.DTGPCs.Item(1, index).Value = "NoUser"
         Me.DTGPCs.Item(2, index).Value = "00:00"
         Me.DTGPCs.Item(3, index).Value = "00:00"
@@ -279,8 +280,6 @@ Public Class FrmAlquiler
                 Call Cargar_Liberar(i)
                 ' Brings the form back from the tray before the message.
                 Me.Visible = True
-                ' Column 0 was just rewritten by Cargar_Liberar, so the message shows the "PC0n"
-                ' name.
                 MsgBox("Hora Cumplida para: " & Me.DTGPCs.Item(0, i).Value & ", Liberacion Completa", MsgBoxStyle.Information, "C@bineitor Control v1.0")
             End If
         Next
@@ -289,8 +288,9 @@ Public Class FrmAlquiler
 
     Private Sub BtnNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNuevo.Click
         Dim FrmAdminUsers As New FrmAdminUsers
+        ' The screen opens in new-user mode: its Nuevo is clicked once it is on screen.
+        AddHandler FrmAdminUsers.Shown, Sub() FrmAdminUsers.BtnNuevo.PerformClick()
         FrmAdminUsers.ShowDialog()
-        FrmAdminUsers.BtnNuevo.PerformClick()
         FrmAdminUsers.Dispose()
     End Sub
 

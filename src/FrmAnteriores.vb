@@ -55,6 +55,9 @@ Public Class FrmAnteriores
         Next
     End Sub
     Private Sub LstUsers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LstUsers.SelectedIndexChanged
+        ' Clearing the list leaves no selection, and the filter's table in Modulo.dt must stay as it
+        ' is.
+        If LstUsers.SelectedIndex = -1 Then Exit Sub
         Try
             Dim Name As String
             ' Names are matched across all users. With repeated names, the last match sets
@@ -76,10 +79,11 @@ Public Class FrmAnteriores
             Dim sql As String
             Dim dtgIdx As Integer
             If MessageBox.Show("Desea Anular el Registro de Alquiler a nombre de: " & Name, "C@BINEITOR CONTROL v1.0", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then
-                sql = "DELETE FROM alquiler WHERE Cod_User='" & Replace(CStr(DTGAlq.Item(0, DTGAlq.CurrentRow.Index).Value), "'", "''") & "' AND id_pc='" & Replace(CStr(DTGAlq.Item(1, DTGAlq.CurrentRow.Index).Value), "'", "''") & "'"
+                ' The user, PC, start and date tell this rental from the user's others.
+                sql = "DELETE FROM alquiler WHERE Cod_User=? AND id_pc=? AND H_Inicio=? AND Fecha=?"
                 dtgIdx = DTGAlq.CurrentRow.Index
 
-                Modulo.Cargar_Tabla(sql)
+                Modulo.Cargar_Tabla(sql, DTGAlq.Item(0, dtgIdx).Value, DTGAlq.Item(1, dtgIdx).Value, DTGAlq.Item(2, dtgIdx).Value, DTGAlq.Item(4, dtgIdx).Value)
                 Cargar_Usuarios()
 
                 Cargar_Alquileres()
@@ -94,6 +98,8 @@ Public Class FrmAnteriores
         LblNombre.Text = Obtener_Nombre(DTGAlq.Item(0, DTGAlq.CurrentRow.Index).Value)
     End Sub
     Private Sub CmbM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbM.SelectedIndexChanged
+        ' An empty hour box becomes 0, so CDbl gets a number.
+        If CmbH.Text = "" Then CmbH.Text = 0
         TxtImporte.Text = Calcular_Importe(CDbl(CmbH.Text), CDbl(CmbM.Text))
     End Sub
     Private Sub CmbH_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbH.SelectedIndexChanged
@@ -136,7 +142,8 @@ Public Class FrmAnteriores
             TxtImporte.Text = "0"
         End If
         Try
-            Modulo.Cargar_Tabla("INSERT INTO Alquiler VALUES('" & Replace(TxtUser.Text, "'", "''") & "', '" & Replace(CmbPc.Text, "'", "''") & "','" & Tiempo & "','" & resultado & "','" & Replace(TxtFecha.Text, "'", "''") & "'," & CDbl(TxtImporte.Text) & ")")
+            ' Str writes the amount with a '.' whatever the culture.
+            Modulo.Cargar_Tabla("INSERT INTO Alquiler VALUES('" & Replace(TxtUser.Text, "'", "''") & "', '" & Replace(CmbPc.Text, "'", "''") & "','" & Tiempo & "','" & resultado & "','" & Replace(TxtFecha.Text, "'", "''") & "'," & Str(CDbl(TxtImporte.Text)) & ")")
             Modulo.dt.Dispose()
             Cargar_Alquileres()
             ' Cargar_Alquileres has just reloaded Modulo.dt, so its row count matches the grid

@@ -59,7 +59,7 @@ Public Class FrmConsul
         RText.Text &= vbNewLine
         For i = 0 To dt.Rows.Count - 1
             For j = 0 To dt.Columns.Count - 1
-                RText.Text = RText.Text & dt.Rows(i).Item(j) & Space(10 - CStr(dt.Rows(i).Item(j)).Length)
+                RText.Text = RText.Text & dt.Rows(i).Item(j) & Space(10 - (dt.Rows(i).Item(j) & "").Length)
             Next
             RText.Text &= vbNewLine
         Next
@@ -116,8 +116,8 @@ Public Class FrmConsul
 
     Private Sub RBTodFech_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBTodFech.CheckedChanged
         If RBTodFech.Checked Then
-            ' The year always comes from today's date, whatever year the picker shows.
-            Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Date.Now.Year
+            ' dd/MM/yyyy becomes MM/dd/yyyy, with the year the picker shows.
+            Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Extrae(DTPHoy.Text, 7, 4)
             Call Reporte("SELECT DISTINCT Alquiler.Fecha, Alquiler.Cod_User, Alquiler.Id_PC, Alquiler.H_Inicio, Alquiler.H_Final, " & _
                      "Alquiler.Importe FROM Usuarios INNER JOIN Alquiler ON Usuarios.[Cod_User] = Alquiler.[Cod_User] " & _
                      "GROUP BY Alquiler.Fecha, Alquiler.Cod_User, Alquiler.Id_PC, Alquiler.H_Inicio, Alquiler.H_Final, " & _
@@ -131,7 +131,7 @@ Public Class FrmConsul
         ' If RBTodFech was not already checked, this fires its handler, which runs the same query
         ' once before the call below.
         RBTodFech.Checked = True
-        Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Date.Now.Year
+        Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Extrae(DTPHoy.Text, 7, 4)
         Call Reporte("SELECT DISTINCT Alquiler.Fecha, Alquiler.Cod_User, Alquiler.Id_PC, Alquiler.H_Inicio, Alquiler.H_Final, " & _
                      "Alquiler.Importe FROM Usuarios INNER JOIN Alquiler ON Usuarios.[Cod_User] = Alquiler.[Cod_User] " & _
                      "GROUP BY Alquiler.Fecha, Alquiler.Cod_User, Alquiler.Id_PC, Alquiler.H_Inicio, Alquiler.H_Final, " & _
@@ -142,7 +142,7 @@ Public Class FrmConsul
 
     Private Sub RBUserFech_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBUserFech.CheckedChanged
         If RBUserFech.Checked Then
-            Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Date.Now.Year
+            Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Extrae(DTPHoy.Text, 7, 4)
             ' Importe is column 4 here, after Nombre, Cod_User, Id_PC and Fecha.
             Call Reporte("SELECT DISTINCTROW Usuarios.Nombre, First(Alquiler.Cod_User) AS Cod_User, First(Alquiler.Id_PC) AS Id_PC, " & _
                     "Format$([Alquiler].[Fecha],'Short Date') AS Fecha, Sum(Alquiler.Importe) AS Importe " & _
@@ -155,7 +155,7 @@ Public Class FrmConsul
 
     Private Sub RBMaqFech_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RBMaqFech.CheckedChanged
         If RBMaqFech.Checked Then
-            Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Date.Now.Year
+            Fecha = Extrae(DTPHoy.Text, 4, 3) & Extrae(DTPHoy.Text, 1, 3) & Extrae(DTPHoy.Text, 7, 4)
             Call Reporte("SELECT DISTINCT Alquiler.Id_PC, Sum(Alquiler.Importe) AS [Importe] FROM Usuarios " & _
                 "INNER JOIN Alquiler ON Usuarios.[Cod_User] = Alquiler.[Cod_User] WHERE Fecha= #" & Fecha & "# GROUP BY Alquiler.Id_PC;", _
                 1, "General", "Ingreso de PC's del dia: " & DTPHoy.Text)
@@ -182,9 +182,13 @@ Public Class FrmConsul
     Private Sub BtnSQL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSQL.Click
         Dim ColImport As String
         ' The answer is passed to an Integer parameter. Cancel returns an empty string, and that
-        ' or any non-numeric answer makes the conversion throw, with no handler in this method.
-        ColImport = InputBox("Ingrese la Comlumna a Sumar", "Edicion SQL de C@ABINEITOR", "")
-        Call Reporte(TxtSQL.Text, ColImport, "SQL", "Consulta SQL")
+        ' or any non-numeric answer makes the conversion throw, which the Catch shows.
+        Try
+            ColImport = InputBox("Ingrese la Comlumna a Sumar", "Edicion SQL de C@ABINEITOR", "")
+            Call Reporte(TxtSQL.Text, ColImport, "SQL", "Consulta SQL")
+        Catch ex As Exception
+            MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
+        End Try
     End Sub
 
     Private Sub BtnCerrar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCerrar.Click
@@ -194,8 +198,8 @@ Public Class FrmConsul
     Private Sub BtnService_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnService.Click
         ' There is no Try here, so if the query throws, the reset lines below are skipped. The
         ' fields then keep the converted text until a picker changes.
-        FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Date.Now.Year
-        FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Date.Now.Year
+        FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Extrae(FInicial, 7, 4)
+        FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Extrae(FFinal, 7, 4)
 
         ' Total is column 5, after Cod, Nombre, Fecha, Cliente and Cantidad.
         Call Reporte("SELECT DISTINCTROW First(OtrosIngDiarios.Cod_Tipo_ing) AS Cod, Itms_otros_Ing.Nombre, " & _
@@ -272,6 +276,8 @@ Public Class FrmConsul
             ' Resetting to 0 lets the next preview or print start from the first character.
             i = 0
         End If
+        Tfuente.Dispose()
+        strFormat.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -287,27 +293,28 @@ Public Class FrmConsul
 
     Private Sub BtnEgresos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEgresos.Click
         Try
-            FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Date.Now.Year
-            FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Date.Now.Year
+            FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Extrae(FInicial, 7, 4)
+            FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Extrae(FFinal, 7, 4)
             ' Cantidad is column 3 and is summed as the expense amount.
             Call Reporte("SELECT  Egresos.Cod_Items, Egresos.Fecha, Egresos.Concepto, Egresos.Cantidad " & _
                          "FROM Egresos " & _
                          "GROUP BY Egresos.Cod_Items, Egresos.Fecha, Egresos.Concepto, Egresos.Cantidad " & _
                          "HAVING (((Egresos.Fecha) Between #" & FInicial & "# And #" & FFinal & "#));", _
                          3, "Reporte de EGRESOS", "Entre: " & FInicial & " y " & FFinal)
-            ' These resets sit inside the Try after the query, so an exception skips them. The
-            ' next click would then convert the already converted text.
+            ' The Catch puts the picker text back as well, so the next click converts it afresh.
             FInicial = DTPDesde.Text
             FFinal = DTPHasta.Text
         Catch ex As Exception
+            FInicial = DTPDesde.Text
+            FFinal = DTPHasta.Text
             MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
         End Try
     End Sub
 
     Private Sub BtnAmbos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAmbos.Click
         Try
-            FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Date.Now.Year
-            FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Date.Now.Year
+            FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Extrae(FInicial, 7, 4)
+            FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Extrae(FFinal, 7, 4)
             Call Reporte("SELECT * FROM Alquiler WHERE " & _
             "Fecha between  #" & FInicial & "# AND #" & FFinal & "#", _
             5, "Reporte de ALQUILERES", "Entre: " & FInicial & " y " & FFinal)
@@ -338,7 +345,7 @@ Public Class FrmConsul
             RText.Text &= vbNewLine
             For i = 0 To dt.Rows.Count - 1
                 For j = 0 To dt.Columns.Count - 1
-                    RText.Text = RText.Text & dt.Rows(i).Item(j) & Space(14 - CStr(dt.Rows(i).Item(j)).Length)
+                    RText.Text = RText.Text & dt.Rows(i).Item(j) & Space(14 - (dt.Rows(i).Item(j) & "").Length)
                 Next
                 RText.Text &= vbNewLine
             Next
@@ -360,14 +367,16 @@ Public Class FrmConsul
             FInicial = DTPDesde.Text
             FFinal = DTPHasta.Text
         Catch ex As Exception
+            FInicial = DTPDesde.Text
+            FFinal = DTPHasta.Text
             MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
         End Try
     End Sub
 
     Private Sub BtnGeneral_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGeneral.Click
         Try
-            FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Date.Now.Year
-            FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Date.Now.Year
+            FInicial = Extrae(FInicial, 4, 3) & Extrae(FInicial, 1, 3) & Extrae(FInicial, 7, 4)
+            FFinal = Extrae(FFinal, 4, 3) & Extrae(FFinal, 1, 3) & Extrae(FFinal, 7, 4)
             RText.Text = "Mis Cabinas" & vbNewLine & "Hoy: " & Date.Today & vbNewLine & vbNewLine
             RText.Text &= "Modo      : REPORTE GENERAL " & vbNewLine & "Se Muestra: Entre " & FInicial & " y " & FFinal & vbNewLine & vbNewLine
             RText.Text &= "TOTAL DE ALQUILERES : S/." & FuncionSQL("SUM", "importe", _
@@ -391,6 +400,8 @@ Public Class FrmConsul
             FInicial = DTPDesde.Text
             FFinal = DTPHasta.Text
         Catch ex As Exception
+            FInicial = DTPDesde.Text
+            FFinal = DTPHasta.Text
             MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
         End Try
     End Sub

@@ -3,7 +3,7 @@ Imports System.Drawing.Printing
 Public Class ConsultasTests
     Inherits Prueba
 
-    ' Another day of this year: the range reports take the year from today.
+    ' Another day of this year.
     Private ReadOnly Otro As Date = If(Date.Today.DayOfYear > 10, Date.Today.AddDays(-10), Date.Today.AddDays(10))
 
     ''' <summary>
@@ -41,9 +41,13 @@ Public Class ConsultasTests
 
     <Fact>
     Public Sub ReportesEnFecha()
+        Dim antes As Date = Otro.AddYears(-1)
+        Cargar_Tabla("INSERT INTO Alquiler VALUES(?, ?, ?, ?, ?, ?)", "BET", "PC01", "08:00", "08:30", antes, 0.7)
         Dim c As FrmConsul = Abrir(Of FrmConsul)()
         c.DTPHoy.Value = Otro
         Total(c, 1, "0.5", Otro & " ANA PC02 09:00 09:30 0.5")
+        c.DTPHoy.Value = antes
+        Total(c, 1, "0.7", antes & " BET PC01 08:00 08:30 0.7")
         c.DTPHoy.Value = Date.Today
         Total(c, 2, "2.3", Date.Today & " BET PC02 10:30 11:45 1.3")
         c.RBUserFech.Checked = True
@@ -54,16 +58,20 @@ Public Class ConsultasTests
 
     <Fact>
     Public Sub ConsultaSQL()
+        ' A rental with no end time yet.
+        Cargar_Tabla("INSERT INTO Alquiler (Cod_User, Id_PC, H_Inicio, Fecha, Importe) VALUES ('BET', 'PC03', '12:00', ?, 1)", Otro)
         Dim c As FrmConsul = Abrir(Of FrmConsul)()
         Dim columna As Action(Of Form) = Sub(f)
                                              f.Controls.OfType(Of TextBox).Single().Text = "5"
                                              f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                                          End Sub
         Con(Sub() c.BtnSQL.PerformClick(), columna)
-        Total(c, 3, "2.8")
+        Total(c, 4, "3.8")
         c.TxtSQL.Text = "Select * From Alquiler Where Fecha = #" & Otro.Month & "/" & Otro.Day & "/" & Otro.Year & "#"
         Con(Sub() c.BtnSQL.PerformClick(), columna)
-        Total(c, 1, "0.5", "ANA PC02 09:00 09:30 " & Otro & " 0.5")
+        Total(c, 2, "1.5", "ANA PC02 09:00 09:30 " & Otro & " 0.5", "BET PC03 12:00 " & Otro & " 1")
+        ' The column prompt cancelled.
+        Assert.StartsWith("Error no Controlado: ", Con(Sub() c.BtnSQL.PerformClick()).Last())
     End Sub
 
     <Fact>
@@ -85,6 +93,11 @@ Public Class ConsultasTests
         c.DTPHasta.Value = Date.Today
         c.BtnGeneral.PerformClick()
         Assert.Contains("TOTAL LIQUIDO       : S/.3.3", Informe(c))
+        ' A range that starts in another year.
+        c.DTPDesde.Value = Otro.AddYears(-1)
+        c.DTPHasta.Value = Otro.AddYears(1)
+        c.BtnGeneral.PerformClick()
+        Assert.Contains("TOTAL DE ALQUILERES : S/.2.8", Informe(c))
     End Sub
 
     <Fact>

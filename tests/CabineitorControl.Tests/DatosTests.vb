@@ -20,6 +20,12 @@ Public Class DatosTests
         Enter(f, "TxtFiltro_KeyPress")
         Assert.Equal("BET", f.TxtUser.Text)
         Assert.Equal("paga al contado", f.TxtObs.Text)
+        ' A shutdown closes the window; the user's close only hides it.
+        Dim cierre As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        Evento(f, "FrmAlquiler_FormClosing", cierre)
+        Assert.False(cierre.Cancel)
+        f.Close()
+        Assert.False(f.Visible Or f.IsDisposed)
     End Sub
 
     <Fact>
@@ -77,12 +83,18 @@ Public Class DatosTests
         f.BtnSig.PerformClick()
         f.BtnModificar.PerformClick()
         f.TxtNomb.Text = "Roberto"
+        f.MTxtNac.Text = ""
+        Assert.StartsWith("Sistema: ", Con(Sub() f.BtnUpdate.PerformClick(), Si, Ok).Last())
         f.MTxtNac.Text = "01/02/2000"
+        f.TxtMail.Text = "beto@correo.com"
+        Enter(f, "TxtMail_KeyPress")
+        f.TxtObs.Text = "paga al contado"
         Assert.Equal({"Desea Actualizar el Registro: BET", "Actualizacion Satisfactoria"}, Con(Sub() f.BtnUpdate.PerformClick(), Si, Ok))
-        Cargar_Tabla("Select Nombre, Fech_Nac, Edad from Usuarios where Cod_User = 'BET'")
+        Cargar_Tabla("Select Nombre, Fech_Nac, Edad, Email, Observacion from Usuarios where Cod_User = 'BET'")
         Assert.Equal("Roberto", dt.Rows(0)(0))
         Assert.Equal(#2/1/2000#, dt.Rows(0)(1))
         Assert.Equal(CLng(Date.Today.Year - 2000), dt.Rows(0)(2))
+        Assert.Equal({"beto@correo.com", "paga al contado"}, {dt.Rows(0)(3), dt.Rows(0)(4)})
         Con(Sub() f.BtnEliminar.PerformClick(), Si)
         Assert.Equal("Registro 1 de 2", f.GBCount.Text)
         Assert.Equal("ANA", f.TxtCod.Text)
@@ -108,17 +120,30 @@ Public Class DatosTests
 
     <Fact>
     Public Sub AlquilerAnteriorSeAgregaMuestraYQuita()
-        Dim f As FrmAnteriores = Anterior("PC03")
-        Assert.Equal({"Registro Guardado Satisfactoriamente"}, Con(Sub() f.BtnAgregar.PerformClick(), Ok))
-        Assert.Equal("Cantidad de Registros: 1", f.LblRegistros.Text)
-        Dim fila As DataGridViewRow = f.DTGAlq.Rows(0)
+        Cargar_Tabla("INSERT INTO Alquiler VALUES('ANA', 'PC03', '08:00', '09:00', ?, 1)", Date.Today.AddDays(-1))
+        ' Saved under a culture with a decimal comma.
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Dim f As FrmAnteriores = Nothing
+        Try
+            f = Anterior("PC03")
+            Assert.Equal({"Registro Guardado Satisfactoriamente"}, Con(Sub() f.BtnAgregar.PerformClick(), Ok))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+        Assert.Equal("Cantidad de Registros: 2", f.LblRegistros.Text)
+        Dim fila As DataGridViewRow = f.DTGAlq.Rows(1)
         Assert.Equal({"ANA", "PC03", "10:20", "11:50"}, Enumerable.Range(0, 4).Select(Function(i) CStr(fila.Cells(i).Value)))
         Assert.Equal(Date.Today, fila.Cells(4).Value)
         Assert.Equal(1.5, fila.Cells(5).Value)
-        Evento(f, "DTGAlq_CellClick", New DataGridViewCellEventArgs(0, 0))
+        ' The save has emptied the hours, and minutes come first.
+        f.CmbM.SelectedItem = "15"
+        Assert.Equal("0.3", f.TxtImporte.Text)
+        f.DTGAlq.CurrentCell = fila.Cells(0)
+        Evento(f, "DTGAlq_CellClick", New DataGridViewCellEventArgs(0, 1))
         Assert.Equal("Ana, Perez (36)", f.LblNombre.Text)
         Con(Sub() f.BtnQuitar.PerformClick(), Si)
-        Assert.Equal(0, f.DTGAlq.Rows.Count)
+        Assert.Equal("08:00", Assert.Single(f.DTGAlq.Rows.Cast(Of DataGridViewRow)).Cells(2).Value)
     End Sub
 
     <Fact>
@@ -140,7 +165,12 @@ Public Class DatosTests
                                             CType(u.Controls.Find(If(TypeOf u Is FrmAdminUsers, "BtnSalir", "BtnCerrar"), True).Single(), Button).PerformClick()
                                         End Sub
         Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnUsuarios.PerformClick(), cerrar))
-        Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnNuevo.PerformClick(), cerrar))
+        Dim nuevo As String = ""
+        Assert.Equal({"Administración de Usuarios"}, Con(Sub() f.BtnNuevo.PerformClick(), Sub(u)
+                                                                                              nuevo = CType(u, FrmAdminUsers).BtnNuevo.Text
+                                                                                              cerrar(u)
+                                                                                          End Sub))
+        Assert.Equal("Cancelar", nuevo)
         Assert.Equal({"Alquileres no Registrados"}, Con(Sub() f.BtnAlqAnt.PerformClick(), cerrar))
         Assert.Equal({"PCs"}, Con(Sub() f.BtnPCs.PerformClick(), cerrar))
         Assert.Equal({"Servicios"}, Con(Sub() f.BtnService.PerformClick(), cerrar))

@@ -2,7 +2,7 @@ Public Class LiberarTests
     Inherits Prueba
 
     ''' <summary>
-    ''' Rents PC02 to a customer from the main window: fixed time where horas is given, open time
+    ''' Rents the second PC to a customer from the main window: fixed time where horas is given, open time
     ''' where it is Nothing.
     ''' </summary>
     Private Function Alquilar(ByVal inicio As String, ByVal horas As String, Optional ByVal minutos As String = "00") As FrmAlquiler
@@ -84,10 +84,12 @@ Public Class LiberarTests
 
     <Fact>
     Public Sub HoraCumplidaLiberaLaPC()
+        ' The second row holds PC03, which its row number does not give.
+        Cargar_Tabla("DELETE FROM Maquinas WHERE Id_PC = 'PC01'")
         Dim f As FrmAlquiler = Alquilar(Hora(-75), "01", "15")
-        Assert.Equal({"Hora Cumplida para: PC02, Liberacion Completa"}, Con(Sub() Evento(f, "TmrControl_Tick", EventArgs.Empty), Ok))
-        Assert.Equal("LIBRE", Fila(f)(4))
-        Assert.Equal({"PC02", "01:15", "1.3"}, Mostrado(Liberada()).Where(Function(x, i) i = 0 Or i >= 4))
+        Assert.Equal({"Hora Cumplida para: PC03, Liberacion Completa"}, Con(Sub() Evento(f, "TmrControl_Tick", EventArgs.Empty), Ok))
+        Assert.Equal({"PC03", "LIBRE"}, {Fila(f)(0), Fila(f)(4)})
+        Assert.Equal({"PC03", "01:15", "1.3"}, Mostrado(Liberada()).Where(Function(x, i) i = 0 Or i >= 4))
     End Sub
 
     <Fact>
