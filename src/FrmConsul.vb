@@ -301,13 +301,12 @@ Public Class FrmConsul
                          "GROUP BY Egresos.Cod_Items, Egresos.Fecha, Egresos.Concepto, Egresos.Cantidad " & _
                          "HAVING (((Egresos.Fecha) Between #" & FInicial & "# And #" & FFinal & "#));", _
                          3, "Reporte de EGRESOS", "Entre: " & FInicial & " y " & FFinal)
-            ' The Catch puts the picker text back as well, so the next click converts it afresh.
-            FInicial = DTPDesde.Text
-            FFinal = DTPHasta.Text
         Catch ex As Exception
+            MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
+        Finally
+            ' The picker text comes back even after an error, so the next click converts it afresh.
             FInicial = DTPDesde.Text
             FFinal = DTPHasta.Text
-            MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
         End Try
     End Sub
 
@@ -364,12 +363,11 @@ Public Class FrmConsul
                     FuncionSQL("SUM", "importe", "Alquiler WHERE Fecha between  #" & FInicial & "# " & _
                     "AND #" & FFinal & "#") + FuncionSQL("SUM", "Total", "otrosingdiarios WHERE " & _
                               "Fecha between  #" & FInicial & "# AND #" & FFinal & "#")
-            FInicial = DTPDesde.Text
-            FFinal = DTPHasta.Text
         Catch ex As Exception
+            MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
+        Finally
             FInicial = DTPDesde.Text
             FFinal = DTPHasta.Text
-            MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
         End Try
     End Sub
 
@@ -397,12 +395,11 @@ Public Class FrmConsul
                                                                    "# AND #" & FFinal & "#") - _
                                                         FuncionSQL("SUM", "Cantidad", "Egresos WHERE Fecha between  #" & FInicial & _
                                                                    "# AND #" & FFinal & "#") & vbNewLine
-            FInicial = DTPDesde.Text
-            FFinal = DTPHasta.Text
         Catch ex As Exception
+            MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
+        Finally
             FInicial = DTPDesde.Text
             FFinal = DTPHasta.Text
-            MsgBox("Error no Controlado: " & ex.Message, MsgBoxStyle.Information, "Consultas de C@bineitor Control - Beta")
         End Try
     End Sub
 
