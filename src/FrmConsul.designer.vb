@@ -30,9 +30,9 @@ Partial Class FrmConsul
 		Me.RBFechas = New System.Windows.Forms.RadioButton
 		Me.GroupBox1 = New System.Windows.Forms.GroupBox
 		Me.GroupBox2 = New System.Windows.Forms.GroupBox
-		Me.Button2 = New System.Windows.Forms.Button
+		Me.BtnImprimir = New System.Windows.Forms.Button
 		Me.BtnCerrar = New System.Windows.Forms.Button
-		Me.BtnPrint = New System.Windows.Forms.Button
+		Me.BtnPrevio = New System.Windows.Forms.Button
 		Me.BtnGuardar = New System.Windows.Forms.Button
 		Me.GroupBox3 = New System.Windows.Forms.GroupBox
 		Me.DTPHoy = New System.Windows.Forms.DateTimePicker
@@ -130,9 +130,9 @@ Partial Class FrmConsul
 		'
 		'GroupBox2
 		'
-		Me.GroupBox2.Controls.Add(Me.Button2)
+		Me.GroupBox2.Controls.Add(Me.BtnImprimir)
 		Me.GroupBox2.Controls.Add(Me.BtnCerrar)
-		Me.GroupBox2.Controls.Add(Me.BtnPrint)
+		Me.GroupBox2.Controls.Add(Me.BtnPrevio)
 		Me.GroupBox2.Controls.Add(Me.BtnGuardar)
 		Me.GroupBox2.Location = New System.Drawing.Point(12, 353)
 		Me.GroupBox2.Name = "GroupBox2"
@@ -141,18 +141,18 @@ Partial Class FrmConsul
 		Me.GroupBox2.TabStop = False
 		Me.GroupBox2.Text = "Documento"
 		'
-		'Button2
+		'BtnImprimir
 		'
-		Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-		Me.Button2.Image = Global.Cabineitor_Control.My.Resources.Resources.Printer_4
-		Me.Button2.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-		Me.Button2.Location = New System.Drawing.Point(140, 19)
-		Me.Button2.Name = "Button2"
-		Me.Button2.Size = New System.Drawing.Size(60, 57)
-		Me.Button2.TabIndex = 1
-		Me.Button2.Text = "Imprimir"
-		Me.Button2.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-		Me.Button2.UseVisualStyleBackColor = True
+		Me.BtnImprimir.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+		Me.BtnImprimir.Image = Global.Cabineitor_Control.My.Resources.Resources.Printer_4
+		Me.BtnImprimir.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+		Me.BtnImprimir.Location = New System.Drawing.Point(140, 19)
+		Me.BtnImprimir.Name = "BtnImprimir"
+		Me.BtnImprimir.Size = New System.Drawing.Size(60, 57)
+		Me.BtnImprimir.TabIndex = 1
+		Me.BtnImprimir.Text = "Imprimir"
+		Me.BtnImprimir.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+		Me.BtnImprimir.UseVisualStyleBackColor = True
 		'
 		'BtnCerrar
 		'
@@ -167,18 +167,18 @@ Partial Class FrmConsul
 		Me.BtnCerrar.TextAlign = System.Drawing.ContentAlignment.BottomCenter
 		Me.BtnCerrar.UseVisualStyleBackColor = True
 		'
-		'BtnPrint
+		'BtnPrevio
 		'
-		Me.BtnPrint.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-		Me.BtnPrint.Image = Global.Cabineitor_Control.My.Resources.Resources.document_zoom
-		Me.BtnPrint.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-		Me.BtnPrint.Location = New System.Drawing.Point(76, 19)
-		Me.BtnPrint.Name = "BtnPrint"
-		Me.BtnPrint.Size = New System.Drawing.Size(60, 57)
-		Me.BtnPrint.TabIndex = 1
-		Me.BtnPrint.Text = "Previo"
-		Me.BtnPrint.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-		Me.BtnPrint.UseVisualStyleBackColor = True
+		Me.BtnPrevio.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+		Me.BtnPrevio.Image = Global.Cabineitor_Control.My.Resources.Resources.document_zoom
+		Me.BtnPrevio.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+		Me.BtnPrevio.Location = New System.Drawing.Point(76, 19)
+		Me.BtnPrevio.Name = "BtnPrevio"
+		Me.BtnPrevio.Size = New System.Drawing.Size(60, 57)
+		Me.BtnPrevio.TabIndex = 1
+		Me.BtnPrevio.Text = "Previo"
+		Me.BtnPrevio.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+		Me.BtnPrevio.UseVisualStyleBackColor = True
 		'
 		'BtnGuardar
 		'
@@ -421,7 +421,7 @@ Partial Class FrmConsul
 	Friend WithEvents RBFechas As System.Windows.Forms.RadioButton
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
 	Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-	Friend WithEvents BtnPrint As System.Windows.Forms.Button
+	Friend WithEvents BtnPrevio As System.Windows.Forms.Button
 	Friend WithEvents BtnGuardar As System.Windows.Forms.Button
 	Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
 	Friend WithEvents RBTodFech As System.Windows.Forms.RadioButton
@@ -433,7 +433,7 @@ Partial Class FrmConsul
 	Friend WithEvents BtnSQL As System.Windows.Forms.Button
 	Friend WithEvents BtnCerrar As System.Windows.Forms.Button
 	Friend WithEvents BtnService As System.Windows.Forms.Button
-	Friend WithEvents Button2 As System.Windows.Forms.Button
+	Friend WithEvents BtnImprimir As System.Windows.Forms.Button
 	Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
 	Friend WithEvents BtnEgresos As System.Windows.Forms.Button
 	Friend WithEvents BtnGeneral As System.Windows.Forms.Button

@@ -216,7 +216,7 @@ Public Class FrmConsul
     End Sub
 
     ' IMPRIMIR E IMPRIMIR PREVIO
-    Private Sub BtnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrint.Click
+    Private Sub BtnPrevio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnPrevio.Click
         ' Mono's preview leaves its own controller on the document, and Mono's print dialog its
         ' wrapper: each button puts back the controller it found, so that Imprimir goes to the
         ' printer and Previo to the preview, whichever came first.
@@ -280,8 +280,7 @@ Public Class FrmConsul
         strFormat.Dispose()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        'impr
+    Private Sub BtnImprimir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnImprimir.Click
         Dim Controlador As PrintController = PrintDocument1.PrintController
         PrintDialog1.Document = PrintDocument1
 

@@ -123,17 +123,17 @@ Public Class ConsultasTests
                                             Next
                                             d.DialogResult = DialogResult.Cancel
                                         End Sub
-        Assert.Single(Con(Sub() c.BtnPrint.PerformClick(), previo))
+        Assert.Single(Con(Sub() c.BtnPrevio.PerformClick(), previo))
         Assert.IsType(Of PrintPreviewDialog)(vista)
         Assert.True(paginas > 0)
         ' Imprimir after Previo sends a job to the printer (the CUPS PDF printer that CI sets up), and
         ' a Previo after that draws its pages again and prints nothing.
         Dim trabajo As Integer = UltimoTrabajo()
-        Assert.Single(Con(Sub() c.Button2.PerformClick(), Sub(d) d.AcceptButton.PerformClick()))
+        Assert.Single(Con(Sub() c.BtnImprimir.PerformClick(), Sub(d) d.AcceptButton.PerformClick()))
         Assert.True(UltimoTrabajo() > trabajo)
         trabajo = UltimoTrabajo()
         paginas = 0
-        Assert.Single(Con(Sub() c.BtnPrint.PerformClick(), previo))
+        Assert.Single(Con(Sub() c.BtnPrevio.PerformClick(), previo))
         Assert.True(paginas > 0)
         Assert.Equal(trabajo, UltimoTrabajo())
     End Sub
