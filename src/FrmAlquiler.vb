@@ -21,7 +21,7 @@ Public Class FrmAlquiler
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAlquiler_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Ingreso: " & Date.Today.ToString("dddd - dd") & " de " & Date.Today.ToString("MMMM")
         Me.MTxtInicio.Text = Now.ToString("hh:mm")
         Call Iniciar_Valores_Tabla()
@@ -351,9 +351,9 @@ Public Class FrmAlquiler
     End Sub
 
     Private Sub BtnAlqAnt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAlqAnt.Click
-        Dim FrmLoginAnt As New FrmAnteriores
-        FrmLoginAnt.ShowDialog()
-        FrmLoginAnt.Dispose()
+        Dim FrmAnteriores As New FrmAnteriores
+        FrmAnteriores.ShowDialog()
+        FrmAnteriores.Dispose()
 
     End Sub
 
