@@ -80,7 +80,7 @@ Public Class FrmAlquiler
         Try
             ' Enter picks the first listed user. With an empty list SetSelected throws, and the
             ' Catch shows it.
-            If Asc(e.KeyChar) = 13 Then
+            If Asc(e.KeyChar) = Keys.Enter Then
                 Me.LstUsers.SetSelected(0, True)
                 CmbH.Focus()
             End If

@@ -34,7 +34,7 @@ Public Class FrmAnteriores
     End Sub
     Private Sub TxtFiltro_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtFiltro.KeyPress
         Try
-            If Asc(e.KeyChar) = 13 Then
+            If Asc(e.KeyChar) = Keys.Enter Then
                 ' Selecting the first name fills TxtUser through SelectedIndexChanged. An empty
                 ' list throws, and the error is shown.
                 LstUsers.SetSelected(0, True)
