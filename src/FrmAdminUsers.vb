@@ -9,14 +9,14 @@ Public Class FrmAdminUsers
         Me.Close()
     End Sub
 
-    Private Sub FrmNuevoUsuario_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub FrmAdminUsers_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview is on, so Escape reaches the form from any field and closes the screen
         ' through BtnSalir.
         If Asc(e.KeyChar) = Keys.Escape Then BtnSalir.PerformClick()
 
     End Sub
 
-    Private Sub FrmNuevoUsuario_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAdminUsers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Cargar_Tabla("Select * from Usuarios")
         ActualizarTexto(0)
         GBCount.Text = "Registro " & intfila + 1 & " de " & dt.Rows.Count
