@@ -1,6 +1,5 @@
 Public Class FrmAdminUsers
     Dim strsql As String
-    Dim cod As String
 
     Dim intfila As Integer
 
