@@ -3,12 +3,12 @@ Public Class DLGContinuar
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' The running main form; index is the row Cargar_Liberar has just released, which gets the
         ' same rental back with its end moved on.
-        Dim n As FrmAlquiler = My.Forms.FrmAlquiler
+        Dim Principal As FrmAlquiler = My.Forms.FrmAlquiler
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        n.DTGPCs.Item(1, CInt(index)).Value = Codigo
-        n.DTGPCs.Item(2, CInt(index)).Value = H_i
-        n.DTGPCs.Item(3, CInt(index)).Value = SumarHoras(H_f, CmbH.Text & ":" & CmbM.Text)
-        n.DTGPCs.Item(4, CInt(index)).Value = "OCUPADO"
+        Principal.DTGPCs.Item(1, index).Value = Codigo
+        Principal.DTGPCs.Item(2, index).Value = H_i
+        Principal.DTGPCs.Item(3, index).Value = SumarHoras(H_f, CmbH.Text & ":" & CmbM.Text)
+        Principal.DTGPCs.Item(4, index).Value = "OCUPADO"
         Me.Close()
     End Sub
 
