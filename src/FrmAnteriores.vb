@@ -178,25 +178,25 @@ Public Class FrmAnteriores
 
         fecha = fecha.AddHours(Integer.Parse(partes2(0)))
         fecha = fecha.AddMinutes(Integer.Parse(partes2(1)))
-        Return fecha.ToString("HH" & ":" & "mm")
+        Return fecha.ToString("HH:mm")
     End Function
     ''' <summary>
     ''' Returns Nothing when the code is not found or the query fails.
     ''' </summary>
     Public Function Obtener_Nombre(ByVal cod As String) As String
-        Dim id As String
+        Dim nombre As String
         Dim i As Integer
         Try
             Modulo.Cargar_Tabla("Select Cod_user,Nombre,Apellido,Edad from Usuarios")
             For i = 0 To Modulo.dt.Rows.Count - 1
                 If CStr(Modulo.dt.Rows(i).Item(0)) = cod Then
-                    id = Modulo.dt.Rows(i).Item(1) & ", " & Modulo.dt.Rows(i).Item(2) & " (" & Modulo.dt.Rows(i).Item(3) & ")"
+                    nombre = Modulo.dt.Rows(i).Item(1) & ", " & Modulo.dt.Rows(i).Item(2) & " (" & Modulo.dt.Rows(i).Item(3) & ")"
                     Exit For
                 End If
             Next
         Catch ex As Exception
             MsgBox("Error del Sistema: " & ex.Message, MsgBoxStyle.Critical, "C@bineitor Control v.1.0")
         End Try
-        Return id
+        Return nombre
     End Function
 End Class
