@@ -229,10 +229,10 @@ Public Class FrmConsul
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Controls(5) is RText only because it is the sixth control added to the form in the
         ' designer. Changing that order prints a different control.
-        VistaPrevia("Courier New", 10, Controls(5).Text, e)
+        DibujarPagina("Courier New", 10, Controls(5).Text, e)
     End Sub
 
-    Private Sub VistaPrevia(ByVal TipoFuente As String, ByVal TamañoFuente As Byte, ByVal TextoImpresion As String, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub DibujarPagina(ByVal TipoFuente As String, ByVal TamañoFuente As Byte, ByVal TextoImpresion As String, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         ' Static keeps the print position across PrintPage calls, so each page continues where the
         ' last one stopped. It shadows the form's field i.
         Static i As Integer
